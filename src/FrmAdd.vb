@@ -76,13 +76,49 @@ Public Class FrmAdd
             End Try
         End If
         If BC = 1 Then Exit Sub
+        Dim itm As ListViewItem
+        itm = Ligne(NumericUpDown1.Value.ToString("N2")) 'MONTANT DE L'AJOUT SUR LA LISTVIEW
+        itm.Group = Groupe(DateTimePicker1.Value)
+        If RadioButton1.Checked Then
+            itm.SubItems.Add("Débit")
+        Else
+            itm.SubItems.Add("Crédit")
+        End If
+        ' This keeps the first 10 characters of the date in the current culture's format, for
+        ' example "03/05/2019 00:00:00" gives "03/05/2019".
+        itm.SubItems.Add(DateTimePicker1.Value.ToString.Remove(10)) 'DATE DE L'AJOUT SUR LA LISTVIEW
+        itm.SubItems.Add(ComboBox1.Text) 'FOURNISSEUR DE L'AJOUT SUR LA LISTVIEW
+        itm.SubItems.Add(TextBox1.Text)
+        itm.SubItems.Add(TextBox2.Text)
+        ' The picker's date without its trailing " HH:mm:ss" is followed by the current time.
+        ' Column 6 sorts on this, so entries on the same day keep their order of entry.
+        Dim tm As String = DateTimePicker1.Value.ToString.Remove(DateTimePicker1.Value.ToString.Length - 9) + " " + Date.Now.ToString
+        itm.SubItems.Add(tm)
+        Solde()
+        Dim b As Integer = 0
+        Dim c As Integer = 0
+        For Each Item In FormMain.ListView1.Items
+            If Item.SubItems(2).Text = tm Then
+                b = FormMain.ListView1.Items.Count - c
+                Exit For
+            End If
+            c += 1
+        Next
+        FormMain.BWgraph.RunWorkerAsync()
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The month group of date d in FormMain.ListView1, added in its sorted place when missing.
+    ''' </summary>
+    Function Groupe(d As Date) As ListViewGroup
         Dim di As String
         ' Group headers are "MM/yyyy" with a two-digit month, for example May 2019 gives
         ' "05/2019". Existing groups are matched on this exact text.
-        If DateTimePicker1.Value.Month.ToString.Count = 1 Then
-            di = "0" + DateTimePicker1.Value.Month.ToString + "/" + DateTimePicker1.Value.Year.ToString
+        If d.Month.ToString.Count = 1 Then
+            di = "0" + d.Month.ToString + "/" + d.Year.ToString
         Else
-            di = DateTimePicker1.Value.Month.ToString + "/" + DateTimePicker1.Value.Year.ToString
+            di = d.Month.ToString + "/" + d.Year.ToString
         End If
 
         Dim a = False
@@ -109,24 +145,17 @@ Public Class FrmAdd
                 End If
             Next I
         End If
-        Dim itm As ListViewItem
-        itm = FormMain.ListView1.Items.Add(NumericUpDown1.Value.ToString("N2")) 'MONTANT DE L'AJOUT SUR LA LISTVIEW
-        itm.Group = FormMain.ListView1.Groups(n)
-        If RadioButton1.Checked Then
-            itm.SubItems.Add("Débit")
-        Else
-            itm.SubItems.Add("Crédit")
-        End If
-        ' This keeps the first 10 characters of the date in the current culture's format, for
-        ' example "03/05/2019 00:00:00" gives "03/05/2019".
-        itm.SubItems.Add(DateTimePicker1.Value.ToString.Remove(10)) 'DATE DE L'AJOUT SUR LA LISTVIEW
-        itm.SubItems.Add(ComboBox1.Text) 'FOURNISSEUR DE L'AJOUT SUR LA LISTVIEW
-        itm.SubItems.Add(TextBox1.Text)
-        itm.SubItems.Add(TextBox2.Text)
-        ' The picker's date without its trailing " HH:mm:ss" is followed by the current time.
-        ' Column 6 sorts on this, so entries on the same day keep their order of entry.
-        Dim tm As String = DateTimePicker1.Value.ToString.Remove(DateTimePicker1.Value.ToString.Length - 9) + " " + Date.Now.ToString
-        itm.SubItems.Add(tm)
+        Return FormMain.ListView1.Groups(n)
+    End Function
+
+    ''' <summary>
+    ''' The row that Button1 fills: a new one here. FrmEdit hands its selected row in instead.
+    ''' </summary>
+    Protected Overridable Function Ligne(montant As String) As ListViewItem
+        Return FormMain.ListView1.Items.Add(montant)
+    End Function
+
+    Sub Solde()
         ' The balance is recomputed from every row's amount, for example -12.50 and 100.00 give
         ' 87.50. The amount text is parsed in the current culture.
         Dim s As Decimal = 0
@@ -137,17 +166,6 @@ Public Class FrmAdd
         FormMain.Label2.Text = s.ToString("N2") + " €"
         FormMain.ListView1.ListViewItemSorter = New ClipBoardManager.ListViewComparer(6, SortOrder.Descending)
         FormMain.ListView1.Sort()
-        Dim b As Integer = 0
-        Dim c As Integer = 0
-        For Each Item In FormMain.ListView1.Items
-            If Item.SubItems(2).Text = tm Then
-                b = FormMain.ListView1.Items.Count - c
-                Exit For
-            End If
-            c += 1
-        Next
-        FormMain.BWgraph.RunWorkerAsync()
-        Me.Close()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click 'boutton annuler

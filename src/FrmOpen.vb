@@ -33,9 +33,16 @@ Public Class FrmOpen
     Private Sub FrmSave_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Panel2.Visible = False
-        FormMain.BW_Open.RunWorkerAsync()
+        Travail().RunWorkerAsync()
 
     End Sub
+
+    ''' <summary>
+    ''' The worker that Load starts; FrmSave gives FormMain's save worker.
+    ''' </summary>
+    Protected Overridable Function Travail() As System.ComponentModel.BackgroundWorker
+        Return FormMain.BW_Open
+    End Function
 
     Private Sub FrmSave_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
 

@@ -55,6 +55,10 @@ Public Class FrmP
 
     End Sub
 
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        Me.Close()
+    End Sub
+
     Private Sub FrmP_Load(sender As Object, e As EventArgs) Handles Me.Load
 
     End Sub
