@@ -1,0 +1,106 @@
+Public Class SaisieTests
+    ''' <summary>
+    ''' Opens FrmAdd from the toolbar and runs the action in it.
+    ''' </summary>
+    Private Sub DansFrmAdd(action As Action)
+        Puis(action)
+        FormMain.ToolStripButton1.PerformClick()
+        Attendre(Function() Not FormMain.BWgraph.IsBusy)
+    End Sub
+
+    <Fact>
+    Sub Ajout_d_un_debit_et_d_un_credit()
+        Fenetres(
+            Sub()
+                Exemple()
+                Demarrer()
+                DansFrmAdd(Sub()
+                               FrmAdd.NumericUpDown1.Value = 12.5D
+                               FrmAdd.ComboBox1.Text = "Boulangerie Martin"
+                               FrmAdd.DateTimePicker1.Value = New Date(2026, 10, 3)
+                               FrmAdd.TreeView1.SelectedNode = FrmAdd.TreeView1.Nodes(1).Nodes(0)
+                               FrmAdd.Button1.PerformClick()
+                           End Sub)
+                ' A credit typed negative is stored positive.
+                DansFrmAdd(Sub()
+                               FrmAdd.RadioButton2.Checked = True
+                               FrmAdd.NumericUpDown1.Value = -100D
+                               FrmAdd.ComboBox1.Text = "Employeur SARL"
+                               FrmAdd.DateTimePicker1.Value = New Date(2026, 12, 20)
+                               FrmAdd.TreeView2.SelectedNode = FrmAdd.TreeView2.Nodes(0).Nodes(1)
+                               FrmAdd.TextBox2.Text = "Trop-perçu"
+                               FrmAdd.Button1.PerformClick()
+                           End Sub)
+                Dim lignes = FormMain.ListView1.Items.Cast(Of ListViewItem)().ToDictionary(Function(i) i.SubItems(2).Text)
+                Assert.Equal({"-12,50", "Débit", "03/10/2026", "Boulangerie Martin", "Courses>Alimentation", ""}, lignes("03/10/2026").SubItems.Cast(Of ListViewItem.ListViewSubItem)().Take(6).Select(Function(s) s.Text))
+                Assert.Equal("10/2026", lignes("03/10/2026").Group.Header)
+                Assert.Equal({"100,00", "Crédit", "20/12/2026", "Employeur SARL", "Revenus>Remboursement", "Trop-perçu"}, lignes("20/12/2026").SubItems.Cast(Of ListViewItem.ListViewSubItem)().Take(6).Select(Function(s) s.Text))
+                Assert.Equal("12/2026", lignes("20/12/2026").Group.Header)
+                Assert.Equal({"12/2026", "11/2026", "10/2026"}, FormMain.ListView1.Groups.Cast(Of ListViewGroup)().Select(Function(g) g.Header))
+                Assert.Equal("375,20 €", FormMain.Label2.Text)
+                Assert.Equal({-12.5, -650, -42.3}, FormMain.Chart1.Series(0).Points.Select(Function(p) p.YValues(0)))
+                Assert.Equal({0, 980, 100.0}, FormMain.Chart1.Series(1).Points.Select(Function(p) p.YValues(0)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Champs_manquants_montrent_leurs_icones_sans_rien_ajouter()
+        Fenetres(
+            Sub()
+                Exemple()
+                Demarrer()
+                Dim debit, credit As Boolean()
+                Puis(Sub()
+                         FrmAdd.Button1.PerformClick()
+                         debit = {FrmAdd.ErrMontant.Visible, FrmAdd.ErrFourni.Visible, FrmAdd.ErrCategorie1D.Visible, FrmAdd.ErrCategorie2C.Visible}
+                         FrmAdd.RadioButton2.Checked = True
+                         FrmAdd.NumericUpDown1.Value = 5D
+                         FrmAdd.ComboBox1.Text = "Employeur SARL"
+                         FrmAdd.Button1.PerformClick()
+                         credit = {FrmAdd.ErrMontant.Visible, FrmAdd.ErrFourni.Visible, FrmAdd.ErrCategorie1D.Visible, FrmAdd.ErrCategorie2C.Visible}
+                         FrmAdd.Button2.PerformClick()
+                     End Sub)
+                FormMain.ToolStripButton1.PerformClick()
+                Assert.Equal({True, True, True, False}, debit)
+                Assert.Equal({False, False, False, True}, credit)
+                Assert.Equal(3, FormMain.ListView1.Items.Count)
+                Assert.Equal("287,70 €", FormMain.Label2.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Categorie_groupe_et_suppression()
+        Fenetres(
+            Sub()
+                Exemple()
+                Demarrer()
+                Dim apresAjout, apresSuppression As String()
+                Puis(Sub()
+                         Puis(Sub()
+                                  FrmAddCateg.ComboBox1.Text = "Débit"
+                                  FrmAddCateg.TextBox1.Text = "Loisirs"
+                                  Attendre(Function() FrmAddCateg.Button1.Enabled)
+                                  FrmAddCateg.Button1.PerformClick()
+                              End Sub)
+                         FrmAdd.Button8.PerformClick()
+                         Puis(Sub()
+                                  FrmAddGrpe.ComboBox1.SelectedItem = "Débit"
+                                  FrmAddGrpe.TreeView1.SelectedNode = FrmAddGrpe.TreeView1.Nodes(2)
+                                  FrmAddGrpe.TextBox1.Text = "Cinéma"
+                                  Attendre(Function() FrmAddGrpe.Button1.Enabled)
+                                  FrmAddGrpe.Button1.PerformClick()
+                              End Sub)
+                         FrmAdd.Button6.PerformClick()
+                         apresAjout = FrmAdd.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.FullPath + "(" + String.Join(",", n.Nodes.Cast(Of TreeNode)().Select(Function(c) c.Text)) + ")").ToArray()
+                         FrmAdd.TreeView1.SelectedNode = FrmAdd.TreeView1.Nodes(0)
+                         Attendre(Function() FrmAdd.Button5.Enabled)
+                         FrmAdd.Button5.PerformClick()
+                         apresSuppression = FrmAdd.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray()
+                         FrmAdd.Button2.PerformClick()
+                     End Sub)
+                FormMain.ToolStripButton1.PerformClick()
+                Assert.Equal({"Maison(Loyer,Électricité)", "Courses(Alimentation,Hygiène)", "Loisirs(Cinéma)"}, apresAjout)
+                Assert.Equal({"Courses", "Loisirs"}, apresSuppression)
+            End Sub)
+    End Sub
+End Class
