@@ -63,15 +63,45 @@ Module Aide
     End Sub
 
     ''' <summary>
+    ''' Runs the action on the first visible form that the test looks for: a message box or a
+    ''' file dialog, whose forms the program doesn't name.
+    ''' </summary>
+    Sub Quand(cherche As Func(Of Form, Boolean), action As Action(Of Form))
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso cherche(x))
+                               If f Is Nothing Then Exit Sub
+                               t.Dispose()
+                               action(f)
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the next message box, and gives its text.
+    ''' </summary>
+    Function Message() As Func(Of String)
+        Dim texte As String = Nothing
+        Quand(Function(f) f.GetType().Name = "MessageBoxForm",
+              Sub(f)
+                  texte = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                  f.Close()
+              End Sub)
+        Return Function() texte
+    End Function
+
+    ''' <summary>
     ''' A new copy of the README's example files, with the settings pointed at them. The folder
     ''' stays the same from test to test: the program's workers read the paths from settings
     ''' windows of their own threads, made in an earlier test.
     ''' </summary>
+    ReadOnly Property Racine As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+
     Function Exemple() As String
         Dim d = IO.Path.Combine(IO.Path.GetTempPath(), "PayE.Tests")
         If IO.Directory.Exists(d) Then IO.Directory.Delete(d, True)
         IO.Directory.CreateDirectory(d)
-        Dim source = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "exemple")
+        Dim source = IO.Path.Combine(Racine, "exemple")
         For Each f In IO.Directory.GetFiles(source)
             IO.File.Copy(f, IO.Path.Combine(d, IO.Path.GetFileName(f)))
         Next
@@ -91,8 +121,4 @@ Module Aide
     Sub Demarrer()
         Application.Run(FrmChargement)
     End Sub
-
-    Function Lignes(lv As ListView) As String()
-        Return lv.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Take(6).Select(Function(s) s.Text)) + "@" + i.Group.Header).ToArray()
-    End Function
 End Module

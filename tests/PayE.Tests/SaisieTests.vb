@@ -103,4 +103,42 @@ Public Class SaisieTests
                 Assert.Equal({"Courses", "Loisirs"}, apresSuppression)
             End Sub)
     End Sub
+
+    <Fact>
+    Sub Modification_deplace_la_ligne_et_suit_le_solde()
+        Fenetres(
+            Sub()
+                Exemple()
+                Demarrer()
+                Dim ligne = Function(montant As String) FormMain.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = montant)
+                ligne("-42,30").Selected = True
+                Dim montre As String() = Nothing
+                Puis(Sub()
+                         montre = {FrmEdit.NumericUpDown1.Value.ToString(), FrmEdit.ComboBox1.Text, FrmEdit.TextBox1.Text, FrmEdit.TreeView1.SelectedNode.FullPath, FrmEdit.DateTimePicker1.Value.ToString("d")}
+                         FrmEdit.NumericUpDown1.Value = 50D
+                         FrmEdit.DateTimePicker1.Value = New Date(2026, 11, 20)
+                         FrmEdit.Button1.PerformClick()
+                     End Sub)
+                FormMain.ToolStripButton2.PerformClick()
+                Attendre(Function() Not FormMain.BWgraph.IsBusy)
+                Assert.Equal({"-42,30", "Supermarché du Centre", "Courses>Alimentation", "Courses>Alimentation", "02/12/2026"}, montre)
+                Assert.Equal(3, FormMain.ListView1.Items.Count)
+                Assert.Equal({"Débit", "20/11/2026", "Supermarché du Centre", "Courses>Alimentation"}, ligne("-50,00").SubItems.Cast(Of ListViewItem.ListViewSubItem)().Skip(1).Take(4).Select(Function(s) s.Text))
+                Assert.Equal("11/2026", ligne("-50,00").Group.Header)
+                Assert.Equal("280,00 €", FormMain.Label2.Text)
+                ' A missing field keeps the row as it was.
+                ligne("-50,00").Selected = True
+                Dim erreur As Boolean
+                Puis(Sub()
+                         FrmEdit.ComboBox1.Text = ""
+                         FrmEdit.Button1.PerformClick()
+                         erreur = FrmEdit.ErrFourni.Visible
+                         FrmEdit.Button2.PerformClick()
+                     End Sub)
+                FormMain.ToolStripButton2.PerformClick()
+                Assert.True(erreur)
+                Assert.Equal("Supermarché du Centre", ligne("-50,00").SubItems(3).Text)
+                Assert.Equal("280,00 €", FormMain.Label2.Text)
+            End Sub)
+    End Sub
 End Class

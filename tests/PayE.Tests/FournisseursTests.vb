@@ -1,0 +1,48 @@
+Public Class FournisseursTests
+    <Fact>
+    Sub Fournisseur_ajoute_en_tete_de_liste_et_en_fin_de_fichier()
+        Fenetres(
+            Sub()
+                Exemple()
+                Demarrer()
+                Dim liste As String() = Nothing, existants As String() = Nothing
+                Puis(Sub()
+                         Puis(Sub()
+                                  existants = FrmAddProv.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+                                  FrmAddProv.TextBox1.Text = "Garage Dupont"
+                                  FrmAddProv.Button1.PerformClick()
+                              End Sub)
+                         FrmAdd.Button3.PerformClick()
+                         liste = FrmAdd.ComboBox1.Items.Cast(Of String)().ToArray()
+                         FrmAdd.Button2.PerformClick()
+                     End Sub)
+                FormMain.ToolStripButton1.PerformClick()
+                Assert.Equal({"Employeur SARL", "Supermarché du Centre", "Électricité de France", "Boulangerie Martin"}, existants)
+                Assert.Equal({"Garage Dupont", "Employeur SARL", "Supermarché du Centre", "Électricité de France", "Boulangerie Martin"}, liste)
+                Assert.Equal({"Boulangerie Martin", "Électricité de France", "Supermarché du Centre", "Employeur SARL", "Garage Dupont"}, IO.File.ReadAllLines(My.Settings.cheminP))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Fournisseurs_coches_supprimes_de_la_liste_et_du_fichier()
+        Fenetres(
+            Sub()
+                Exemple()
+                Demarrer()
+                Dim liste As String() = Nothing
+                Puis(Sub()
+                         Puis(Sub()
+                                  FrmSupprProv.ListView1.Items(0).Checked = True
+                                  FrmSupprProv.ListView1.Items(3).Checked = True
+                                  FrmSupprProv.Button1.PerformClick()
+                              End Sub)
+                         FrmAdd.Button4.PerformClick()
+                         liste = FrmAdd.ComboBox1.Items.Cast(Of String)().ToArray()
+                         FrmAdd.Button2.PerformClick()
+                     End Sub)
+                FormMain.ToolStripButton1.PerformClick()
+                Assert.Equal({"Supermarché du Centre", "Électricité de France"}, liste)
+                Assert.Equal({"Électricité de France", "Supermarché du Centre"}, IO.File.ReadAllLines(My.Settings.cheminP))
+            End Sub)
+    End Sub
+End Class
