@@ -45,4 +45,30 @@ Public Class FournisseursTests
                 Assert.Equal({"Électricité de France", "Supermarché du Centre"}, IO.File.ReadAllLines(My.Settings.cheminP))
             End Sub)
     End Sub
+
+    <Fact>
+    Sub Fichier_des_fournisseurs_absent_laisse_la_liste_inchangee()
+        Fenetres(
+            Sub()
+                Exemple()
+                Demarrer()
+                IO.File.Delete(My.Settings.cheminP)
+                Dim texte As Func(Of String) = Nothing, liste As String() = Nothing
+                Puis(Sub()
+                         Puis(Sub()
+                                  FrmAddProv.TextBox1.Text = "Garage Dupont"
+                                  texte = Message()
+                                  FrmAddProv.Button1.PerformClick()
+                                  FrmAddProv.Button2.PerformClick()
+                              End Sub)
+                         FrmAdd.Button3.PerformClick()
+                         liste = FrmAdd.ComboBox1.Items.Cast(Of String)().ToArray()
+                         FrmAdd.Button2.PerformClick()
+                     End Sub)
+                FormMain.ToolStripButton1.PerformClick()
+                Assert.Contains("fournisseurs.txt", texte())
+                Assert.Equal(4, liste.Length)
+                Assert.False(IO.File.Exists(My.Settings.cheminP))
+            End Sub)
+    End Sub
 End Class

@@ -49,7 +49,7 @@ Public Class SaisieTests
             Sub()
                 Exemple()
                 Demarrer()
-                Dim debit, credit As Boolean()
+                Dim debit As Boolean() = Nothing, credit As Boolean() = Nothing
                 Puis(Sub()
                          FrmAdd.Button1.PerformClick()
                          debit = {FrmAdd.ErrMontant.Visible, FrmAdd.ErrFourni.Visible, FrmAdd.ErrCategorie1D.Visible, FrmAdd.ErrCategorie2C.Visible}
@@ -74,7 +74,7 @@ Public Class SaisieTests
             Sub()
                 Exemple()
                 Demarrer()
-                Dim apresAjout, apresSuppression As String()
+                Dim apresAjout As String() = Nothing, apresSuppression As String() = Nothing
                 Puis(Sub()
                          Puis(Sub()
                                   FrmAddCateg.ComboBox1.Text = "Débit"
