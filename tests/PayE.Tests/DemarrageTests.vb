@@ -62,6 +62,19 @@ Public Class DemarrageTests
     End Sub
 
     <Fact>
+    Sub Sans_ouverture_par_defaut_la_liste_reste_vide()
+        Fenetres(
+            Sub()
+                Exemple()
+                My.Settings.CheckENRetOPENparDEFAUT = False
+                Demarrer()
+                Assert.True(FormMain.Visible)
+                Assert.Empty(FormMain.ListView1.Items)
+                Assert.Equal(4, FrmAdd.ComboBox1.Items.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub Theme_sombre_applique_au_demarrage()
         Fenetres(
             Sub()
