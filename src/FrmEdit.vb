@@ -31,6 +31,21 @@ Public Class FrmEdit
         TextBox2.Text = itm.SubItems(5).Text
     End Sub
 
+    ''' <summary>
+    ''' The trees here are copies of FrmAdd's: a category deleted here (Button5, after FrmAdd's
+    ''' handler) is deleted there, and what FrmAddGrpe and FrmAddCateg add to FrmAdd's trees
+    ''' (Button6, Button8) is copied here once they close.
+    ''' </summary>
+    Private Sub Categories_Click(sender As Object, e As EventArgs) Handles Button5.Click, Button6.Click, Button8.Click
+        If sender Is Button5 Then
+            Copier(TreeView1, FrmAdd.TreeView1)
+            Copier(TreeView2, FrmAdd.TreeView2)
+        Else
+            Copier(FrmAdd.TreeView1, TreeView1)
+            Copier(FrmAdd.TreeView2, TreeView2)
+        End If
+    End Sub
+
     Private Sub Copier(source As TreeView, cible As TreeView)
         cible.Nodes.Clear()
         For Each n As TreeNode In source.Nodes

@@ -141,4 +141,33 @@ Public Class SaisieTests
                 Assert.Equal("280,00 €", FormMain.Label2.Text)
             End Sub)
     End Sub
+
+    <Fact>
+    Sub Categories_ajoutees_et_supprimees_depuis_FrmEdit_vont_aussi_a_FrmAdd()
+        Fenetres(
+            Sub()
+                Exemple()
+                Demarrer()
+                FormMain.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "-42,30").Selected = True
+                Dim edit As String() = Nothing, add As String() = Nothing
+                Puis(Sub()
+                         Puis(Sub()
+                                  FrmAddCateg.ComboBox1.Text = "Débit"
+                                  FrmAddCateg.TextBox1.Text = "Loisirs"
+                                  Attendre(Function() FrmAddCateg.Button1.Enabled)
+                                  FrmAddCateg.Button1.PerformClick()
+                              End Sub)
+                         FrmEdit.Button8.PerformClick()
+                         FrmEdit.TreeView1.SelectedNode = FrmEdit.TreeView1.Nodes(0)
+                         Attendre(Function() FrmEdit.Button5.Enabled)
+                         FrmEdit.Button5.PerformClick()
+                         edit = FrmEdit.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray()
+                         add = FrmAdd.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray()
+                         FrmEdit.Button2.PerformClick()
+                     End Sub)
+                FormMain.ToolStripButton2.PerformClick()
+                Assert.Equal({"Courses", "Loisirs"}, edit)
+                Assert.Equal({"Courses", "Loisirs"}, add)
+            End Sub)
+    End Sub
 End Class
