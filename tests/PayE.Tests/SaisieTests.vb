@@ -8,6 +8,18 @@ Public Class SaisieTests
         Attendre(Function() Not FormMain.BWgraph.IsBusy)
     End Sub
 
+    ''' <summary>
+    ''' Fills FrmAddCateg, about to open, with a debit category.
+    ''' </summary>
+    Private Sub Categorie(nom As String)
+        Puis(Sub()
+                 FrmAddCateg.ComboBox1.Text = "Débit"
+                 FrmAddCateg.TextBox1.Text = nom
+                 Attendre(Function() FrmAddCateg.Button1.Enabled)
+                 FrmAddCateg.Button1.PerformClick()
+             End Sub)
+    End Sub
+
     <Fact>
     Sub Ajout_d_un_debit_et_d_un_credit()
         Fenetres(
@@ -76,12 +88,7 @@ Public Class SaisieTests
                 Demarrer()
                 Dim apresAjout As String() = Nothing, apresSuppression As String() = Nothing
                 Puis(Sub()
-                         Puis(Sub()
-                                  FrmAddCateg.ComboBox1.Text = "Débit"
-                                  FrmAddCateg.TextBox1.Text = "Loisirs"
-                                  Attendre(Function() FrmAddCateg.Button1.Enabled)
-                                  FrmAddCateg.Button1.PerformClick()
-                              End Sub)
+                         Categorie("Loisirs")
                          FrmAdd.Button8.PerformClick()
                          Puis(Sub()
                                   FrmAddGrpe.ComboBox1.SelectedItem = "Débit"
@@ -151,12 +158,7 @@ Public Class SaisieTests
                 FormMain.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "-42,30").Selected = True
                 Dim edit As String() = Nothing, add As String() = Nothing
                 Puis(Sub()
-                         Puis(Sub()
-                                  FrmAddCateg.ComboBox1.Text = "Débit"
-                                  FrmAddCateg.TextBox1.Text = "Loisirs"
-                                  Attendre(Function() FrmAddCateg.Button1.Enabled)
-                                  FrmAddCateg.Button1.PerformClick()
-                              End Sub)
+                         Categorie("Loisirs")
                          FrmEdit.Button8.PerformClick()
                          FrmEdit.TreeView1.SelectedNode = FrmEdit.TreeView1.Nodes(0)
                          Attendre(Function() FrmEdit.Button5.Enabled)
