@@ -10,6 +10,8 @@ if [ ! -f "$dossier/cert.pem" ]; then
     openssl req -x509 -newkey rsa:2048 -nodes -days 365 -subj "/CN=smtp.free.fr" \
         -addext "subjectAltName=DNS:smtp.free.fr" \
         -keyout "$dossier/key.pem" -out "$dossier/cert.pem" 2>/dev/null
+    # One made before for smtp.free.fr, trusted under the same file name, would hide the new one.
+    rm -f "$HOME/.config/.mono/new-certs/Trust/$(openssl x509 -noout -subject_hash -in "$dossier/cert.pem").0"
     cert-sync --quiet --user "$dossier/cert.pem"
 fi
 grep -q "smtp.free.fr" /etc/hosts || echo "127.0.0.1 smtp.free.fr" >> /etc/hosts

@@ -16,6 +16,8 @@ Public Class RapportTests
                          FrmP.infosyst.Checked = infos
                          texte = Message()
                          FrmP.env.PerformClick()
+                         ' Sent, FrmP closes itself; not sent, it stays open.
+                         If FrmP.Visible Then FrmP.Button3.PerformClick()
                      End Sub)
                 FormMain.ToolStripButton6.PerformClick()
             End Sub)
