@@ -7,7 +7,7 @@ Public Class FrmSettings
     ''' Each browse button fills the text box of its own panel.
     ''' </summary>
     Private Sub Parcourir_Click(sender As Object, e As EventArgs) Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click
-        Dim t As TextBox = sender.Parent.Controls.OfType(Of TextBox)().First()
+        Dim t As TextBox = CType(sender, Control).Parent.Controls.OfType(Of TextBox)().First()
         OpenFileDialog1.FileName = t.Text
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then t.Text = OpenFileDialog1.FileName
     End Sub

@@ -62,6 +62,30 @@ Public Class DemarrageTests
     End Sub
 
     <Fact>
+    Sub Parcourir_remplit_la_seule_case_de_son_bouton()
+        Fenetres(
+            Sub()
+                Dim d = Exemple()
+                Dim choisi = IO.Path.Combine(d, "autres.txt")
+                IO.File.WriteAllText(choisi, "")
+                Demarrer()
+                Dim cases As String() = Nothing
+                Puis(Sub()
+                         Quand(Function(f) f.GetType().Name = "DialogForm",
+                               Sub(f)
+                                   f.Controls.OfType(Of ComboBox)().Single(Function(c) c.Text.EndsWith("fournisseurs.txt")).Text = choisi
+                                   f.AcceptButton.PerformClick()
+                               End Sub)
+                         FrmSettings.Button2.PerformClick()
+                         cases = {FrmSettings.TextBox1.Text, FrmSettings.TextBox2.Text, FrmSettings.TextBox3.Text, FrmSettings.TextBox4.Text}
+                         FrmSettings.Button6.PerformClick()
+                     End Sub)
+                FormMain.ToolStripButton5.PerformClick()
+                Assert.Equal({"compte.txt", choisi, "debits.txt", "credits.txt"}.Select(Function(f) IO.Path.Combine(d, f)), cases)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub Sans_ouverture_par_defaut_la_liste_reste_vide()
         Fenetres(
             Sub()
