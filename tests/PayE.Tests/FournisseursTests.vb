@@ -1,22 +1,33 @@
 Public Class FournisseursTests
+    ''' <summary>
+    ''' Opens FrmAdd from the toolbar, runs the action in the suppliers dialog that the button
+    ''' opens, and gives FrmAdd's list once that dialog has closed.
+    ''' </summary>
+    Private Function Fournisseurs(bouton As Button, action As Action) As String()
+        Dim liste As String() = Nothing
+        Puis(Sub()
+                 Puis(action)
+                 bouton.PerformClick()
+                 liste = FrmAdd.ComboBox1.Items.Cast(Of String)().ToArray()
+                 FrmAdd.Button2.PerformClick()
+             End Sub)
+        FormMain.ToolStripButton1.PerformClick()
+        Return liste
+    End Function
+
     <Fact>
     Sub Fournisseur_ajoute_en_tete_de_liste_et_en_fin_de_fichier()
         Fenetres(
             Sub()
                 Exemple()
                 Demarrer()
-                Dim liste As String() = Nothing, existants As String() = Nothing
-                Puis(Sub()
-                         Puis(Sub()
-                                  existants = FrmAddProv.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
-                                  FrmAddProv.TextBox1.Text = "Garage Dupont"
-                                  FrmAddProv.Button1.PerformClick()
-                              End Sub)
-                         FrmAdd.Button3.PerformClick()
-                         liste = FrmAdd.ComboBox1.Items.Cast(Of String)().ToArray()
-                         FrmAdd.Button2.PerformClick()
-                     End Sub)
-                FormMain.ToolStripButton1.PerformClick()
+                Dim existants As String() = Nothing
+                Dim liste = Fournisseurs(FrmAdd.Button3,
+                                         Sub()
+                                             existants = FrmAddProv.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+                                             FrmAddProv.TextBox1.Text = "Garage Dupont"
+                                             FrmAddProv.Button1.PerformClick()
+                                         End Sub)
                 Assert.Equal({"Employeur SARL", "Supermarché du Centre", "Électricité de France", "Boulangerie Martin"}, existants)
                 Assert.Equal({"Garage Dupont", "Employeur SARL", "Supermarché du Centre", "Électricité de France", "Boulangerie Martin"}, liste)
                 Assert.Equal({"Boulangerie Martin", "Électricité de France", "Supermarché du Centre", "Employeur SARL", "Garage Dupont"}, IO.File.ReadAllLines(My.Settings.cheminP))
@@ -29,18 +40,12 @@ Public Class FournisseursTests
             Sub()
                 Exemple()
                 Demarrer()
-                Dim liste As String() = Nothing
-                Puis(Sub()
-                         Puis(Sub()
-                                  FrmSupprProv.ListView1.Items(0).Checked = True
-                                  FrmSupprProv.ListView1.Items(3).Checked = True
-                                  FrmSupprProv.Button1.PerformClick()
-                              End Sub)
-                         FrmAdd.Button4.PerformClick()
-                         liste = FrmAdd.ComboBox1.Items.Cast(Of String)().ToArray()
-                         FrmAdd.Button2.PerformClick()
-                     End Sub)
-                FormMain.ToolStripButton1.PerformClick()
+                Dim liste = Fournisseurs(FrmAdd.Button4,
+                                         Sub()
+                                             FrmSupprProv.ListView1.Items(0).Checked = True
+                                             FrmSupprProv.ListView1.Items(3).Checked = True
+                                             FrmSupprProv.Button1.PerformClick()
+                                         End Sub)
                 Assert.Equal({"Supermarché du Centre", "Électricité de France"}, liste)
                 Assert.Equal({"Électricité de France", "Supermarché du Centre"}, IO.File.ReadAllLines(My.Settings.cheminP))
             End Sub)
@@ -53,19 +58,14 @@ Public Class FournisseursTests
                 Exemple()
                 Demarrer()
                 IO.File.Delete(My.Settings.cheminP)
-                Dim texte As Func(Of String) = Nothing, liste As String() = Nothing
-                Puis(Sub()
-                         Puis(Sub()
-                                  FrmAddProv.TextBox1.Text = "Garage Dupont"
-                                  texte = Message()
-                                  FrmAddProv.Button1.PerformClick()
-                                  FrmAddProv.Button2.PerformClick()
-                              End Sub)
-                         FrmAdd.Button3.PerformClick()
-                         liste = FrmAdd.ComboBox1.Items.Cast(Of String)().ToArray()
-                         FrmAdd.Button2.PerformClick()
-                     End Sub)
-                FormMain.ToolStripButton1.PerformClick()
+                Dim texte As Func(Of String) = Nothing
+                Dim liste = Fournisseurs(FrmAdd.Button3,
+                                         Sub()
+                                             FrmAddProv.TextBox1.Text = "Garage Dupont"
+                                             texte = Message()
+                                             FrmAddProv.Button1.PerformClick()
+                                             FrmAddProv.Button2.PerformClick()
+                                         End Sub)
                 Assert.Contains("fournisseurs.txt", texte())
                 Assert.Equal(4, liste.Length)
                 Assert.False(IO.File.Exists(My.Settings.cheminP))
