@@ -3,17 +3,17 @@ Imports System.IO
 
 Public Class FrmAdd
     Sub C1()
-        BackgroundWorker1.RunWorkerAsync()
+        BackgroundWorker1.RunWorkerAsync(FrmSettings.TextBox2.Text)
     End Sub
 
     Sub C3()
         FrmChargement.Label7.Text = "Chargement du tableau des débits par défaut (" + FrmSettings.TextBox3.Text + ") ..."
-        BackgroundWorker2.RunWorkerAsync()
+        BackgroundWorker2.RunWorkerAsync(FrmSettings.TextBox3.Text)
     End Sub
 
     Sub C4()
         FrmChargement.Label7.Text = "Chargement du tableau des crédits par défaut (" + FrmSettings.TextBox4.Text + ") ..."
-        BackgroundWorker3.RunWorkerAsync()
+        BackgroundWorker3.RunWorkerAsync(FrmSettings.TextBox4.Text)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click 'ajouter débit/crédit
@@ -260,7 +260,7 @@ Public Class FrmAdd
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            Dim l() = File.ReadAllLines(FrmSettings.TextBox2.Text)
+            Dim l() = File.ReadAllLines(e.Argument)
             Dim c As Integer = l.Length
             ' The lines are added last to first, so the last line of the file comes first in the
             ' list.
@@ -268,15 +268,7 @@ Public Class FrmAdd
                 ComboBox1.Items.Add(l(cpt))
             Next cpt
         Catch ex As Exception
-            ' Load errors are shown only when the option on FrmChargement is checked. Otherwise
-            ' the list stays as loaded so far.
-            If FrmChargement.CheckBox1.Checked Then
-                FrmErr.SetERR("Une erreur lors de l'ouverture du fichier contenant les fournisseurs est survenue et à empeché son ouverture." +
-                                  vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
-                                  vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
-                                  ex.Data.ToString, ex.ToString, ex.Message)
-                FrmErr.ShowDialog()
-            End If
+            e.Result = ex
         End Try
     End Sub
 
@@ -288,7 +280,7 @@ Public Class FrmAdd
             catmodel.Tag = "00.00"
             Dim C As String = ""
             Dim Centry As New TreeNode
-            Dim l As List(Of String) = File.ReadAllLines(FrmSettings.TextBox3.Text).ToList
+            Dim l As List(Of String) = File.ReadAllLines(e.Argument).ToList
             For m As Integer = 0 To l.Count - 1
                 ' Each line is read by its first marker in this order: "~" names the group, "?"
                 ' sets the group tag, "/&" adds a category, "/°" tags the last added category, "_"
@@ -318,13 +310,7 @@ Public Class FrmAdd
                 End If
             Next
         Catch ex As Exception
-            If FrmChargement.CheckBox1.Checked Then
-                FrmErr.SetERR("Une erreur lors de l'ouverture du fichier contenant le tableau des débits est survenue et à empeché son ouverture." +
-                                  vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
-                                  vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
-                                  ex.Data.ToString, ex.ToString, ex.Message)
-                FrmErr.ShowDialog()
-            End If
+            e.Result = ex
         End Try
     End Sub
 
@@ -335,7 +321,7 @@ Public Class FrmAdd
             catmodel.Tag = "00.00"
             Dim C As String = ""
             Dim Centry As New TreeNode
-            Dim l As List(Of String) = File.ReadAllLines(FrmSettings.TextBox4.Text).ToList
+            Dim l As List(Of String) = File.ReadAllLines(e.Argument).ToList
             For m As Integer = 0 To l.Count - 1
                 If l(m).Contains("~") Then
                     catmodel.Text = l(m).Replace("~", "")
@@ -355,13 +341,7 @@ Public Class FrmAdd
                 End If
             Next
         Catch ex As Exception
-            If FrmChargement.CheckBox1.Checked Then
-                FrmErr.SetERR("Une erreur lors de l'ouverture du fichier contenant le tableau des crédits est survenue et à empeché son ouverture." +
-                                  vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
-                                  vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
-                                  ex.Data.ToString, ex.ToString, ex.Message)
-                FrmErr.ShowDialog()
-            End If
+            e.Result = ex
         End Try
     End Sub
 
@@ -369,14 +349,40 @@ Public Class FrmAdd
     ''' The loading form's timer restarts when each load ends, whether it failed or not.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        ' Load errors are shown only when the option on FrmChargement is checked. Otherwise
+        ' the list stays as loaded so far.
+        If e.Result IsNot Nothing AndAlso FrmChargement.CheckBox1.Checked Then
+            Dim ex As Exception = e.Result
+            FrmErr.SetERR("Une erreur lors de l'ouverture du fichier contenant les fournisseurs est survenue et à empeché son ouverture." +
+                              vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
+                              vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
+                              ex.Data.ToString, ex.ToString, ex.Message)
+            FrmErr.ShowDialog()
+        End If
         FrmChargement.Timer1.Start()
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
+        If e.Result IsNot Nothing AndAlso FrmChargement.CheckBox1.Checked Then
+            Dim ex As Exception = e.Result
+            FrmErr.SetERR("Une erreur lors de l'ouverture du fichier contenant le tableau des débits est survenue et à empeché son ouverture." +
+                              vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
+                              vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
+                              ex.Data.ToString, ex.ToString, ex.Message)
+            FrmErr.ShowDialog()
+        End If
         FrmChargement.Timer1.Start()
     End Sub
 
     Private Sub BackgroundWorker3_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker3.RunWorkerCompleted
+        If e.Result IsNot Nothing AndAlso FrmChargement.CheckBox1.Checked Then
+            Dim ex As Exception = e.Result
+            FrmErr.SetERR("Une erreur lors de l'ouverture du fichier contenant le tableau des crédits est survenue et à empeché son ouverture." +
+                              vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
+                              vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
+                              ex.Data.ToString, ex.ToString, ex.Message)
+            FrmErr.ShowDialog()
+        End If
         FrmChargement.Timer1.Start()
     End Sub
 

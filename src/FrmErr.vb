@@ -24,7 +24,7 @@ Public Class FrmErr
         Dim save As New SaveFileDialog
         save.Filter = "Fichier texte|*.txt"
         save.FileName = "Rapport d'erreur Pay€.txt"
-        save.ValidateNames = False
+        save.ValidateNames = True
         If save.ShowDialog() = DialogResult.OK Then
             ' Replaces any existing file and writes UTF-8.
             Dim rapport As New System.IO.StreamWriter(save.FileName)

@@ -11,33 +11,33 @@ Public Class FrmP
 
         Try
 
-            Dim msg As New MailMessage
-            Dim sc As New SmtpClient("smtp.free.fr")
+            Using msg As New MailMessage, sc As New SmtpClient("smtp.free.fr")
 
-            msg.From = New MailAddress("reports@mailbox.example")
-            msg.To.Add("reports@mailbox.example")
-            ' An empty title still sends, with the subject ending at the slash.
-            msg.Subject = "Problème signalé (Pay€)/" & t.Text
-            ' Unchecked, the body carries no OS or application version details.
-            If infosyst.Checked = True Then
+                msg.From = New MailAddress("reports@mailbox.example")
+                msg.To.Add("reports@mailbox.example")
+                ' An empty title still sends, with the subject ending at the slash.
+                msg.Subject = "Problème signalé (Pay€)/" & t.Text
+                ' Unchecked, the body carries no OS or application version details.
+                If infosyst.Checked = True Then
 
-                msg.Body = "Signaler le : " & My.Computer.Clock.LocalTime & vbCrLf & _
-                    "Déscription de l'érreur : " & vbCrLf & m.Text & _
-                    vbCrLf & vbCrLf & "Info sur le système :" & vbCrLf & "syst.exploitation - " & My.Computer.Info.OSFullName & vbCrLf & "indicateur platforme - " & My.Computer.Info.OSPlatform & vbCrLf & "v.system - " & My.Computer.Info.OSVersion & vbCrLf & _
-                    "v.logiciel - " & My.Application.Info.Version.ToString()
+                    msg.Body = "Signaler le : " & My.Computer.Clock.LocalTime & vbCrLf & _
+                        "Déscription de l'érreur : " & vbCrLf & m.Text & _
+                        vbCrLf & vbCrLf & "Info sur le système :" & vbCrLf & "syst.exploitation - " & My.Computer.Info.OSFullName & vbCrLf & "indicateur platforme - " & My.Computer.Info.OSPlatform & vbCrLf & "v.system - " & My.Computer.Info.OSVersion & vbCrLf & _
+                        "v.logiciel - " & My.Application.Info.Version.ToString()
 
-            Else
+                Else
 
-                msg.Body = "Signaler le : " & My.Computer.Clock.LocalTime & vbCrLf & _
-                    "Déscription de l'érreur : " & vbCrLf & m.Text & _
-                    vbCrLf & vbCrLf & "Info sur le système : Pas d'info !"
+                    msg.Body = "Signaler le : " & My.Computer.Clock.LocalTime & vbCrLf & _
+                        "Déscription de l'érreur : " & vbCrLf & m.Text & _
+                        vbCrLf & vbCrLf & "Info sur le système : Pas d'info !"
 
-            End If
+                End If
 
-            sc.Port = sc.Port.ToString
-            sc.Credentials = New System.Net.NetworkCredential("account@mailbox.example", "YOUR_SMTP_PASSWORD")
-            sc.EnableSsl = True
-            sc.Send(msg)
+                sc.Port = sc.Port.ToString
+                sc.Credentials = New System.Net.NetworkCredential("account@mailbox.example", "YOUR_SMTP_PASSWORD")
+                sc.EnableSsl = True
+                sc.Send(msg)
+            End Using
 
         Catch ex As Exception
 

@@ -91,9 +91,7 @@ Module Aide
     End Function
 
     ''' <summary>
-    ''' A new copy of the README's example files, with the settings pointed at them. The folder
-    ''' stays the same from test to test: the program's workers read the paths from settings
-    ''' windows of their own threads, made in an earlier test.
+    ''' A new copy of the README's example files, with the settings pointed at them.
     ''' </summary>
     ReadOnly Property Racine As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
 

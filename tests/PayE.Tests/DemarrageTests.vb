@@ -113,24 +113,30 @@ Public Class DemarrageTests
             End Sub)
     End Sub
 
-    <Fact>
-    Sub Fichier_absent_montre_FrmErr_quand_les_erreurs_sont_affichees()
+    ''' <summary>
+    ''' The suppliers file is read by FrmAdd's worker, the ledger by FormMain's: either error shows
+    ''' in the program's own FrmErr, on its thread.
+    ''' </summary>
+    <Theory>
+    <InlineData("cheminP")>
+    <InlineData("cheminDR")>
+    Sub Fichier_absent_montre_FrmErr_quand_les_erreurs_sont_affichees(reglage As String)
         Fenetres(
             Sub()
                 Dim absent = IO.Path.Combine(Exemple(), "absent.txt")
-                My.Settings.cheminDR = absent
+                My.Settings(reglage) = absent
                 My.Settings.SHOWerror = True
-                Dim vu As String = Nothing
-                Dim t As New Timer With {.Interval = 50}
-                AddHandler t.Tick, Sub()
-                                       If Not FrmErr.Visible Then Exit Sub
-                                       t.Dispose()
-                                       vu = FrmErr.Controls.Find("labelS", True)(0).Text
-                                       FrmErr.Close()
-                                   End Sub
-                t.Start()
+                Dim vu As Form = Nothing
+                Dim texte As String = Nothing
+                Quand(Function(f) TypeOf f Is FrmErr,
+                      Sub(f)
+                          vu = f
+                          texte = f.Controls.Find("labelS", True)(0).Text
+                          f.Invoke(Sub() f.Close())
+                      End Sub)
                 Demarrer()
-                Assert.Contains(absent, vu)
+                Assert.Same(FrmErr, vu)
+                Assert.Contains(absent, texte)
                 Assert.True(FormMain.Visible)
             End Sub)
     End Sub
