@@ -65,14 +65,7 @@ Public Class FormMain
 
     Private Sub BW_C2_RunWorkerCompleted(sender As Object, e As ComponentModel.RunWorkerCompletedEventArgs) Handles BW_C2.RunWorkerCompleted
         If e.Error IsNot Nothing Then
-            ' As for FrmAdd's files, the error shows only when the loading form's option is checked.
-            If FrmChargement.CheckBox1.Checked Then
-                FrmErr.SetERR("Une erreur lors de l'ouverture du fichier de débits/crédits par défaut est survenue et à empeché son ouverture." +
-                                  vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
-                                  vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
-                                  e.Error.Data.ToString, e.Error.ToString, e.Error.Message)
-                FrmErr.ShowDialog()
-            End If
+            FrmAdd.ErreurDeChargement("fichier de débits/crédits par défaut", e.Error)
         ElseIf e.Result IsNot Nothing Then
             Remplir(e.Result)
         End If

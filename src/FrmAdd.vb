@@ -346,43 +346,34 @@ Public Class FrmAdd
     End Sub
 
     ''' <summary>
+    ''' A file that the start couldn't read, in FrmErr. Load errors are shown only when the option
+    ''' on FrmChargement is checked.
+    ''' </summary>
+    Sub ErreurDeChargement(fichier As String, ex As Exception)
+        If ex Is Nothing OrElse Not FrmChargement.CheckBox1.Checked Then Exit Sub
+        FrmErr.SetERR("Une erreur lors de l'ouverture du " + fichier + " est survenue et à empeché son ouverture." +
+                          vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
+                          vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
+                          ex.Data.ToString, ex.ToString, ex.Message)
+        FrmErr.ShowDialog()
+    End Sub
+
+    ''' <summary>
     ''' The loading form's timer restarts when each load ends, whether it failed or not.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        ' Load errors are shown only when the option on FrmChargement is checked. Otherwise
-        ' the list stays as loaded so far.
-        If e.Result IsNot Nothing AndAlso FrmChargement.CheckBox1.Checked Then
-            Dim ex As Exception = e.Result
-            FrmErr.SetERR("Une erreur lors de l'ouverture du fichier contenant les fournisseurs est survenue et à empeché son ouverture." +
-                              vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
-                              vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
-                              ex.Data.ToString, ex.ToString, ex.Message)
-            FrmErr.ShowDialog()
-        End If
+        ' On an error the list stays as loaded so far.
+        ErreurDeChargement("fichier contenant les fournisseurs", e.Result)
         FrmChargement.Timer1.Start()
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
-        If e.Result IsNot Nothing AndAlso FrmChargement.CheckBox1.Checked Then
-            Dim ex As Exception = e.Result
-            FrmErr.SetERR("Une erreur lors de l'ouverture du fichier contenant le tableau des débits est survenue et à empeché son ouverture." +
-                              vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
-                              vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
-                              ex.Data.ToString, ex.ToString, ex.Message)
-            FrmErr.ShowDialog()
-        End If
+        ErreurDeChargement("fichier contenant le tableau des débits", e.Result)
         FrmChargement.Timer1.Start()
     End Sub
 
     Private Sub BackgroundWorker3_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker3.RunWorkerCompleted
-        If e.Result IsNot Nothing AndAlso FrmChargement.CheckBox1.Checked Then
-            Dim ex As Exception = e.Result
-            FrmErr.SetERR("Une erreur lors de l'ouverture du fichier contenant le tableau des crédits est survenue et à empeché son ouverture." +
-                              vbCrLf + "Vous pouvez modifier le chemin d'enregistrement dans les paramètres." +
-                              vbCrLf + "Consulter le raport d'erreur pour plus d'information.", "Une erreur s'est produite lors de l'ouverture du fichier !",
-                              ex.Data.ToString, ex.ToString, ex.Message)
-            FrmErr.ShowDialog()
-        End If
+        ErreurDeChargement("fichier contenant le tableau des crédits", e.Result)
         FrmChargement.Timer1.Start()
     End Sub
 
