@@ -30,7 +30,7 @@ Public Class FrmOpen
 
     End Function
 
-    Private Sub FrmSave_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmOpen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Panel2.Visible = False
         Travail().RunWorkerAsync()
@@ -44,7 +44,7 @@ Public Class FrmOpen
         Return FormMain.BW_Open
     End Function
 
-    Private Sub FrmSave_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
+    Private Sub FrmOpen_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
 
         Timer1.Stop()
 

@@ -7,7 +7,7 @@ Public Class FrmP
     ''' Any failure while building or sending shows the exception text and leaves the dialog open;
     ''' only a successful send confirms and closes it.
     ''' </summary>
-    Private Sub e_Click(sender As Object, e As EventArgs) Handles env.Click
+    Private Sub env_Click(sender As Object, e As EventArgs) Handles env.Click
 
         Try
 
