@@ -221,14 +221,14 @@ Public Class FrmAdd
     End Sub
 
     Private Sub TreeView2_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles TreeView2.AfterSelect
-        TextBox1.Text = TreeView2.SelectedNode.FullPath.ToString
+        TextBox1.Text = TreeView2.SelectedNode.FullPath
     End Sub
 
     ''' <summary>
     ''' FullPath joins the node names with "&gt;", for example "Groupe&gt;Catégorie".
     ''' </summary>
     Private Sub TreeView1_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles TreeView1.AfterSelect
-        TextBox1.Text = TreeView1.SelectedNode.FullPath.ToString
+        TextBox1.Text = TreeView1.SelectedNode.FullPath
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click 'bouton ajouter groupe

@@ -33,7 +33,6 @@ Public Class FrmP
 
                 End If
 
-                sc.Port = sc.Port.ToString
                 sc.Credentials = New System.Net.NetworkCredential("account@mailbox.example", "YOUR_SMTP_PASSWORD")
                 sc.EnableSsl = True
                 sc.Send(msg)
